@@ -315,7 +315,7 @@ Public Class Form3
     <System.STAThreadAttribute()> _
 Public Shared Sub Main()
         ' The entry point lives in this class but starts Form1.
-        System.Windows.Forms.Application.Run(New Form1)
+        System.Windows.Forms.Application.Run(Form1)
     End Sub
     ''' <summary>
     ''' Copies the database only when a retention limit is selected and no auto backup exists yet,

@@ -4,6 +4,11 @@
 Public Class TransparentRichTextBox
     Inherits RichTextBox
 
+    Public Sub New()
+        SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+        BackColor = Color.Transparent
+    End Sub
+
     Protected Overrides ReadOnly Property CreateParams() As CreateParams
         Get
             Dim params As CreateParams = MyBase.CreateParams

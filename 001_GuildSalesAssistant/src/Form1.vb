@@ -35,6 +35,10 @@ Public Class Form1
         End If
         ' UserSettings.txt lies in the folder above SavedVariables.
         usersettings = Strings.Left(savedpath, InStrRev(savedpath, "\", Len(savedpath) - 1)) & "UserSettings.txt"
+        ' Without the saved variables of the add-on that Form6 links to, no new sales come in.
+        If Not File.Exists(savedpath & "MasterMerchant.lua") Then
+            Form6.Show()
+        End If
 
         ArchiveMode = My.Computer.Registry.GetValue(key, "Arch", False)
         autoload = My.Computer.Registry.GetValue(key, "Auto", False)
@@ -136,6 +140,16 @@ Public Class Form1
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         daychange()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Form2.Show()
+        Try
+            Form2.Form2_Load()
+        Catch ex As EntryPointNotFoundException
+            ' Without Windows' user32 (under Mono), the calculator keeps its minimize and maximize
+            ' boxes; it runs all the same, and Form2 closes when it exits.
+        End Try
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -16,6 +16,7 @@ Public Class Form2
     Private Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Long
     Public Sub ProcessExited(ByVal sender As Object, ByVal e As EventArgs)
         Dim d As New Del(AddressOf ShowForm)
+        Me.Invoke(d)
         Me.Close()
     End Sub
 

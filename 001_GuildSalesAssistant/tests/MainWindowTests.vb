@@ -86,6 +86,33 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub RequirementNoticeShowsExactlyWithoutMasterMerchant()
+        StartProgram().Close()
+        Assert.Single(Application.OpenForms.OfType(Of Form6)())
+        Application.OpenForms.OfType(Of Form6)().Single().Close()
+
+        File.WriteAllText(Path.Combine(SavedVariables, "MasterMerchant.lua"), "MM00Data = {}")
+        StartProgram()
+        Assert.Empty(Application.OpenForms.OfType(Of Form6)())
+    End Sub
+
+    <Fact>
+    Public Sub CalculatorButtonStartsTheCalculatorAndTheHelperClosesWithIt()
+        Dim form = StartProgram()
+        form.Button2.PerformClick()
+        Dim helper = Application.OpenForms.OfType(Of Form2)().Single()
+        Assert.False(helper.Enabled)
+
+        Dim calculator = Process.GetProcesses().Single(Function(running) File.Exists("/proc/" & running.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & running.Id & "/cmdline").Contains("Calc.exe"))
+        calculator.Kill()
+        Dim waited = Stopwatch.StartNew()
+        While Not helper.IsDisposed And waited.ElapsedMilliseconds < 10000
+            Application.DoEvents()
+        End While
+        Assert.True(helper.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub SplashAddsADotPerTick()
         Dim splash As New Leeloo
         splash.Show()

@@ -103,6 +103,8 @@ Public Class Form1
                 If Regex.IsMatch(line, "^\s*\[\d+\]\s*=") Then
                     sale = New Dictionary(Of String, String)
                     sales.Add(sale)
+                    ' Lets the splash's timer add its dots while the sales load.
+                    Application.DoEvents()
                 ElseIf field.Success And sale IsNot Nothing Then
                     sale(field.Groups(1).Value) = field.Groups(2).Value
                 End If

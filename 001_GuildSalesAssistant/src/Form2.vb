@@ -18,6 +18,7 @@ Public Class Form2
         Dim d As New Del(AddressOf ShowForm)
         Me.Invoke(d)
         Me.Close()
+        CType(sender, Process).Dispose()
     End Sub
 
 
@@ -38,6 +39,8 @@ Public Class Form2
             p.StartInfo.FileName = "Calc.exe"
         End If
         AddHandler p.Exited, AddressOf ProcessExited
+        ' Raises Exited on this form's thread, which alone may close it.
+        p.SynchronizingObject = Me
         Me.Enabled = False
         ' Without this, Exited is never raised, so this form stays disabled and never closes.
         p.EnableRaisingEvents = True

@@ -257,11 +257,11 @@ Public Class Form3
                                                           MessageBoxButtons.YesNo))
 
             If Answer2 = vbYes Then
-                ' DeleteSubKey with True throws when ShopAssist is absent. Closing this form
+                ' DeleteSubKey with False passes over an absent ShopAssist. Closing this form
                 ' afterwards by any way but Cancel writes the checkbox values again and re-creates
                 ' the key.
                 Dim rootKey As RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software", True)
-                rootKey.DeleteSubKey("ShopAssist", True)
+                rootKey.DeleteSubKey("ShopAssist", False)
                 rootKey.Close()
 
                 MsgBox("All registry entries for GSA have been deleted.", 0, "Guild Sales Assistant")

@@ -98,6 +98,8 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub CalculatorButtonStartsTheCalculatorAndTheHelperClosesWithIt()
+        ' The helper must be closed on its own thread, as Windows requires.
+        Control.CheckForIllegalCrossThreadCalls = True
         Dim form = StartProgram()
         form.Button2.PerformClick()
         Dim helper = Application.OpenForms.OfType(Of Form2)().Single()

@@ -145,6 +145,8 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' One calculator at a time: Form2 closes when the first exits and cannot wait on a second.
+        If Form2.Visible Then Return
         Form2.Show()
         Try
             Form2.Form2_Load()

@@ -318,12 +318,12 @@ Public Shared Sub Main()
         System.Windows.Forms.Application.Run(Form1)
     End Sub
     ''' <summary>
-    ''' Copies the database only when a retention limit is selected and no auto backup exists yet,
-    ''' so the first backup is kept. A missing database file throws.
+    ''' Copies the database only when a retention limit is selected, the database exists and no
+    ''' auto backup exists yet, so the first backup is kept.
     ''' </summary>
     Private Sub Backup_Once()
         If ComboBox3.SelectedIndex > 0 Then
-            If Not File.Exists(Form1.savedpath & "GSA_Datase_Auto_Backup.lua") Then
+            If Not File.Exists(Form1.savedpath & "GSA_Datase_Auto_Backup.lua") And File.Exists(Form1.savedpath & "GuildSalesAssistantDB.lua") Then
                 Dim Source As Object = Form1.savedpath & "GuildSalesAssistantDB.lua"
                 Dim Dest As Object = Form1.savedpath & "GSA_Datase_Auto_Backup.lua"
                 File.Copy(Source, Dest, True)

@@ -102,6 +102,7 @@ Public Class MainWindowTests
         Control.CheckForIllegalCrossThreadCalls = True
         Dim form = StartProgram()
         form.Button2.PerformClick()
+        form.Button2.PerformClick()
         Dim helper = Application.OpenForms.OfType(Of Form2)().Single()
         Assert.False(helper.Enabled)
 

@@ -97,6 +97,15 @@ Public Class OptionsTests
         Application.DoEvents()
         Assert.Empty(titles)
         Assert.Equal(-90, Setting("PurgeValue"))
+
+        ' With no database yet there is nothing to back up, and the limit still applies.
+        File.Delete(Path.Combine(SavedVariables, "GSA_Datase_Auto_Backup.lua"))
+        File.Delete(Path.Combine(SavedVariables, "GuildSalesAssistantDB.lua"))
+        options.ComboBox3.SelectedIndex = 0
+        titles = OnModal(Click("Yes"), Click("OK"))
+        options.ComboBox3.SelectedIndex = 2
+        Assert.Equal({"Caution", "GSA Notification"}, titles)
+        Assert.Equal(-60, Setting("PurgeValue"))
     End Sub
 
     <Fact>

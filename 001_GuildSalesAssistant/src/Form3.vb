@@ -264,7 +264,7 @@ Public Class Form3
                 rootKey.DeleteSubKey("ShopAssist", False)
                 rootKey.Close()
 
-                MsgBox("All registry entries for GSA have been deleted.", 0, "Guild Sales Assistant")
+                MsgBox("All registry entries for GSA have been deleted.", MsgBoxStyle.OkOnly, "Guild Sales Assistant")
             End If
 
         End If
@@ -305,11 +305,8 @@ Public Class Form3
     End Sub
 
 
-    Private Property maileraddy As Object
-
     Private Sub linkLabel1_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        maileraddy = "mailto:feedback@mail.example?subject=GSA Feedback"
-        System.Diagnostics.Process.Start(maileraddy)
+        System.Diagnostics.Process.Start("mailto:feedback@mail.example?subject=GSA Feedback")
 
     End Sub
     <System.STAThreadAttribute()> _
@@ -324,9 +321,7 @@ Public Shared Sub Main()
     Private Sub Backup_Once()
         If ComboBox3.SelectedIndex > 0 Then
             If Not File.Exists(Form1.savedpath & "GSA_Datase_Auto_Backup.lua") And File.Exists(Form1.savedpath & "GuildSalesAssistantDB.lua") Then
-                Dim Source As Object = Form1.savedpath & "GuildSalesAssistantDB.lua"
-                Dim Dest As Object = Form1.savedpath & "GSA_Datase_Auto_Backup.lua"
-                File.Copy(Source, Dest, True)
+                File.Copy(Form1.savedpath & "GuildSalesAssistantDB.lua", Form1.savedpath & "GSA_Datase_Auto_Backup.lua", True)
             End If
 
         End If

@@ -51,14 +51,14 @@ Public Class Form2
         ' would miss the calculator window.
         p.WaitForInputIdle()
 
-        Dim hwnd As Integer = CInt(p.MainWindowHandle)
+        Dim hwnd As IntPtr = p.MainWindowHandle
         Dim dwndLong As Long
-        dwndLong = GetWindowLong(CType(hwnd, IntPtr), GWL_STYLE)
+        dwndLong = GetWindowLong(hwnd, GWL_STYLE)
         ' Clearing bits 0x20000 and 0x10000 removes the minimize and maximize boxes, so a style of
         ' 0x00CF0000 becomes 0x00CC0000.
         dwndLong = dwndLong And &HFFFDFFFF And &HFFFEFFFF
 
-        SetWindowLong(CType(hwnd, IntPtr), GWL_STYLE, CInt(dwndLong))
+        SetWindowLong(hwnd, GWL_STYLE, CInt(dwndLong))
     End Sub
 
     Public Sub close_app()

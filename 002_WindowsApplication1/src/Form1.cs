@@ -1,9 +1,7 @@
 using System;
-using System.Data;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using WindowsApplication1;
 
 
 namespace WindowsApplication1
